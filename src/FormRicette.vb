@@ -7,9 +7,10 @@ Public Class FormRicette
 
     ''' <summary>
     ''' The form cannot be built unless the configuration has a "DBA_Recipt" connection string. Each
-    ''' command opens and closes this connection.
+    ''' command opens and closes this connection, except while Save holds it open in TransDBA.
     ''' </summary>
     Private ConnDBA As New OleDbConnection(ConfigurationManager.ConnectionStrings("DBA_Recipt").ConnectionString)
+    Private TransDBA As OleDbTransaction
     Private dt As New DataTable
 
 
@@ -64,27 +65,27 @@ Public Class FormRicette
         DataGridViewMod.AutoResizeColumns()
     End Sub
     Private Sub RecordDelete()
-        ConnDBA.Open()
+        If TransDBA Is Nothing Then ConnDBA.Open()
 
         Dim sqlstring As String = "DELETE FROM Modelli WHERE Codice = ?"
 
-        Dim CMD As New OleDbCommand(sqlstring, ConnDBA)
+        Dim CMD As New OleDbCommand(sqlstring, ConnDBA, TransDBA)
         ' Val reads only the leading digits, so the code is sent as a number. For example, "12" is
         ' sent as 12.
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsCod.Text))
         Dim RDR = CMD.ExecuteScalar
 
-        ConnDBA.Close()
+        If TransDBA Is Nothing Then ConnDBA.Close()
 
     End Sub
     Private Sub RecordInsert()
-        ConnDBA.Open()
+        If TransDBA Is Nothing Then ConnDBA.Open()
 
         ' With no column list, the values go into the table's columns in order. OleDb binds "?" by
         ' position, not by name, so the parameters below must stay in this order: code,
         ' description, core H, core W, joint, aux 1 to 4.
         Dim sqlstring As String = "INSERT INTO Modelli VALUES (?,?,?,?,?,?,?,?,?)"
-        Dim CMD As New OleDbCommand(sqlstring, ConnDBA)
+        Dim CMD As New OleDbCommand(sqlstring, ConnDBA, TransDBA)
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsCod.Text))
         CMD.Parameters.AddWithValue("?", TextBoxInsDesc.Text)
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsCoreH.Text))
@@ -96,7 +97,7 @@ Public Class FormRicette
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsAux4.Text))
         Dim RDR = CMD.ExecuteScalar
 
-        ConnDBA.Close()
+        If TransDBA Is Nothing Then ConnDBA.Close()
 
     End Sub
     ''' <summary>
@@ -273,8 +274,17 @@ Public Class FormRicette
         End If
         ' Delete then insert makes Save an upsert keyed on Codice: an existing model is replaced,
         ' and a new code deletes nothing. Reversing the order would remove the row just inserted.
-        RecordDelete()
-        RecordInsert()
+        ' Both run in one transaction, so an insert that fails keeps the model it would replace.
+        ConnDBA.Open()
+        TransDBA = ConnDBA.BeginTransaction()
+        Try
+            RecordDelete()
+            RecordInsert()
+            TransDBA.Commit()
+        Finally
+            TransDBA = Nothing
+            ConnDBA.Close()
+        End Try
         UpdateDataGridMod()
     End Sub
 

@@ -17,14 +17,33 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             Connection.Close()
         End Sub
+
+        Public Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction(Connection.BeginTransaction())
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' Closing the connection before Commit rolls the transaction back.
+    ''' </summary>
+    Public Class OleDbTransaction
+        Friend ReadOnly Transaction As Mono.Data.Sqlite.SqliteTransaction
+
+        Friend Sub New(transaction As Mono.Data.Sqlite.SqliteTransaction)
+            Me.Transaction = transaction
+        End Sub
+
+        Public Sub Commit()
+            Transaction.Commit()
+        End Sub
     End Class
 
     Public Class OleDbCommand
         Private ReadOnly Command As Mono.Data.Sqlite.SqliteCommand
         Public ReadOnly Parameters As OleDbParameterCollection
 
-        Public Sub New(sql As String, connection As OleDbConnection)
-            Command = New Mono.Data.Sqlite.SqliteCommand(sql, connection.Connection)
+        Public Sub New(sql As String, connection As OleDbConnection, Optional transaction As OleDbTransaction = Nothing)
+            Command = New Mono.Data.Sqlite.SqliteCommand(sql, connection.Connection, transaction?.Transaction)
             Parameters = New OleDbParameterCollection(Command.Parameters)
         End Sub
 

@@ -138,6 +138,15 @@ Public Class FormRicetteTests
         Assert.Equal(2, rows.Count)
         Assert.Equal({7L, "secondo", 12.5, 30.0, "BLOCK-P", 0L, 0L, 0L, 0L}, rows(1).ItemArray)
         Assert.Equal({3L, 7L}, GridCodes(form))
+        ' The trigger stands for a column constraint that refuses an insert. The model that the
+        ' insert would replace stays, and the next Save still works.
+        Query("CREATE TRIGGER Vincolo BEFORE INSERT ON Modelli WHEN NEW.Descrizione = 'rifiutata' BEGIN SELECT RAISE(ABORT, 'vincolo'); END")
+        Fill(form, "7", "rifiutata")
+        Assert.ThrowsAny(Of Exception)(Sub() Click(form, "ButtonSaveRecipt"))
+        Assert.Equal("secondo", Query("SELECT Descrizione FROM Modelli WHERE Codice = 7").Rows(0)(0))
+        Fill(form, "7", "terzo")
+        Click(form, "ButtonSaveRecipt")
+        Assert.Equal("terzo", Query("SELECT Descrizione FROM Modelli WHERE Codice = 7").Rows(0)(0))
     End Sub
 
     <Fact>
