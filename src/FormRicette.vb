@@ -73,7 +73,7 @@ Public Class FormRicette
         ' Val reads only the leading digits, so the code is sent as a number. For example, "12" is
         ' sent as 12.
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsCod.Text))
-        Dim RDR = CMD.ExecuteScalar
+        CMD.ExecuteScalar()
 
         If TransDBA Is Nothing Then ConnDBA.Close()
 
@@ -95,7 +95,7 @@ Public Class FormRicette
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsAux2.Text))
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsAux3.Text))
         CMD.Parameters.AddWithValue("?", Val(TextBoxInsAux4.Text))
-        Dim RDR = CMD.ExecuteScalar
+        CMD.ExecuteScalar()
 
         If TransDBA Is Nothing Then ConnDBA.Close()
 
